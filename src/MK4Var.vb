@@ -1029,4 +1029,11 @@ Module MK4Var
     Public k_Yhomephase As Single = 0
     Public k_Zhomephase As Single = 0
     Public k_END_DATA As Single = 0
+    ' PROGRAM
+    ''' <summary>
+    ''' ConfigFile is the path of the Configuration_Overall.h in use. Arresto is set once the program
+    ''' has begun to close, so the FormClosing that Application.Exit raises again returns at once.
+    ''' </summary>
+    Public ConfigFile As String = ""
+    Public Arresto As Boolean = False
 End Module

@@ -101,17 +101,16 @@ Public Class UpgraderTests
 
     <Fact>
     Public Sub LoadReadsEveryKindOfValueAndWritesItBack()
-        Dim Block As String
+        Dim Source As String = ChangedFile()
 
-        Assert.True(ReadConf(ChangedFile()))
+        Assert.True(ReadConf(Source))
         Assert.Equal(0.05F, k_pidkp0)
         Assert.Equal(-1.0F, k_Xhoming)
         Assert.Equal("Stampante", k_customname)
         Assert.Equal("X", k_Xmotor.name)
         Assert.Equal("54", k_Xmotor.Pstep)
         Assert.Equal("", k_Ymotor.name)
-        Block = Saved()
-        Assert.Equal(IO.File.ReadAllText(ChangedFile()).Replace(Header, ""), Block)
+        Assert.Equal(IO.File.ReadAllText(Source).Replace(Header, ""), Saved())
     End Sub
 
     <Fact>

@@ -48,15 +48,15 @@ Partial Module MK4Sub
         PrintLine(intHandle, """txbuffersize"": " + CStr(k_txbuffersize.ToString()).Replace(",", ".") + ",")
         PrintLine(intHandle, """rxbuffersize"": " + CStr(k_rxbuffersize.ToString()).Replace(",", ".") + ",")
         ' Quoted entries skip the comma replacement, so their text is written exactly as CStr
-        ' produces it in the current culture. Characters inside the value are not escaped before
-        ' the closing quote is added. A string value that is Nothing concatenates as empty, giving
-        ' "".
+        ' produces it in the current culture. Outside the free-text settings below, characters
+        ' inside the value are not escaped before the closing quote is added. A string value that
+        ' is Nothing concatenates as empty, giving "".
         PrintLine(intHandle, """serialxonxoff"": """ + CStr(k_serialxonxoff) + """,")
         ' Names and free-text settings are written in quotes. Their JSON value is always a string,
-        ' whatever the variable's type.
-        PrintLine(intHandle, """customname"": """ + CStr(k_customname) + """,")
-        PrintLine(intHandle, """customconfig"": """ + CStr(k_customconfig) + """,")
-        PrintLine(intHandle, """machineuuid"": """ + CStr(k_machineuuid) + """,")
+        ' whatever the variable's type, with each \ and " in it escaped as \\ and \".
+        PrintLine(intHandle, """customname"": """ + CStr(k_customname).Replace("\", "\\").Replace("""", "\""") + """,")
+        PrintLine(intHandle, """customconfig"": """ + CStr(k_customconfig).Replace("\", "\\").Replace("""", "\""") + """,")
+        PrintLine(intHandle, """machineuuid"": """ + CStr(k_machineuuid).Replace("\", "\\").Replace("""", "\""") + """,")
 
         ' killMethod and notimeouts are written as numbers, while the parser and ok flags after
         ' them are written as quoted strings. A reader must compare those flags as text, not as

@@ -11,29 +11,37 @@ Partial Module MK4Sub
 
         i = FreeFile()
         FileOpen(i, FileOut, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
-        If DBase Then
-            PrintLine(i, "")
-        Else
-            fn2 = FreeFile()
-            FileOpen(fn2, FileIn, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
-            Line = LineInput(fn2)
-            ' Copies header lines up to, but not including, the marker line; the input must
-            ' contain that marker or reading runs past end of file.
-            While Not Line.StartsWith("/* Below you will find")
-                If Line.Contains("Firmware Version") Then
-                    t = Math.Max(0, Len(Line))
-                    Line = " *   Firmware Ver. V4.4.0 GC"
-                    ' The new text is 28 characters, so padding keeps the closing "*" at the
-                    ' original width: a 60-character line gets 31 spaces.
-                    Line &= Space(t - 29) & "*"
-                End If
-                PrintLine(i, Line)
-                Line = LineInput(fn2)
-            End While
-            FileClose(fn2)
-        End If
+        Try
+            If DBase Then
+                PrintLine(i, "")
+            Else
+                fn2 = FreeFile()
+                FileOpen(fn2, FileIn, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
+                Try
+                    Line = LineInput(fn2)
+                    ' Copies header lines up to, but not including, the marker line; an input
+                    ' without that marker is copied whole.
+                    While Not Line.StartsWith("/* Below you will find")
+                        If Line.Contains("Firmware Version") Then
+                            t = Math.Max(29, Len(Line))
+                            Line = " *   Firmware Ver. V4.4.0 GC"
+                            ' The new text is 28 characters, so padding keeps the closing "*" at the
+                            ' original width: a 60-character line gets 31 spaces.
+                            Line &= Space(t - 29) & "*"
+                        End If
+                        PrintLine(i, Line)
+                        If EOF(fn2) Then Exit While
+                        Line = LineInput(fn2)
+                    End While
+                Finally
+                    FileClose(fn2)
+                End Try
+            End If
+        Finally
+            ' Both files are closed even when reading or writing fails.
+            FileClose(i)
+        End Try
 
-        FileClose(i)
         Return True
     End Function
 
@@ -46,7 +54,7 @@ Partial Module MK4Sub
     ''' </summary>
     Public Function ReadConf(ByVal FileName As String) As Boolean
         Const StartMarker As String = "========== Start configuration string =========="
-        Dim fn As Integer, Line As String = "", Parts() As String, Campo As Reflection.FieldInfo
+        Dim fn As Integer, Line As String = "", Parts() As String, Campo As Reflection.FieldInfo, Valore As String
         Dim Motore As Driver
 
         fn = FreeFile()
@@ -77,7 +85,10 @@ Partial Module MK4Sub
                 ' Val always reads a dot as the decimal separator, whatever the culture.
                 Campo.SetValue(Nothing, CSng(Val(Parts(1).Replace("""", "").Replace(",", "").Trim)))
             Else
-                Campo.SetValue(Nothing, Parts(1).Replace("""", "").Replace(",", "").Trim)
+                ' A quoted text keeps its commas and colons, and \" and \\ read back as " and \.
+                Valore = Mid(Line, InStr(Line, ":") + 1).Trim.TrimEnd(",").Trim
+                If Valore Like """*""" Then Valore = Mid(Valore, 2, Len(Valore) - 2).Replace("\\", "\").Replace("\""", """")
+                Campo.SetValue(Nothing, Valore)
             End If
         Loop
         FileClose(fn)

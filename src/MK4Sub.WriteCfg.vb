@@ -9,7 +9,7 @@ Partial Module MK4Sub
     ''' </summary>
     Public Function WriteCfg(ByVal File As String) As Boolean
 
-        Dim Result1 As Boolean = False
+        Dim Result As Boolean = False
         Dim intHandle As Integer
         ' FreeFile returns a file number not currently in use. Every PrintLine below and the
         ' FileClose at the end must use this same number.
@@ -1113,7 +1113,7 @@ Partial Module MK4Sub
         ' leaves the block terminated.
         FileClose(intHandle)
 
-        Return Result1
+        Return Result
 
     End Function
 

@@ -14,7 +14,7 @@ Public Class frmMain
         e.Cancel = Cancel
     End Sub
 
-    Private Sub frmLoadSave_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Verifica esistenza file configurazione attivo.
         ReadCfg(False)
         ConfigFile = IIf(ConfigFile <> "", ConfigFile, "")

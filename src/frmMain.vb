@@ -1,7 +1,5 @@
 Public Class frmMain
 
-    Dim FileNum As Integer
-
     Private Sub frmMain_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Cancel As Boolean
         If Arresto Then Exit Sub
@@ -17,7 +15,6 @@ Public Class frmMain
     Private Sub frmMain_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Verifica esistenza file configurazione attivo.
         ReadCfg(False)
-        ConfigFile = IIf(ConfigFile <> "", ConfigFile, "")
         txtConfig.Text = ConfigFile
         btnLoad.Focus()
         ReadConf("")
